@@ -344,11 +344,11 @@ Public Class FormMain
         End If
     End Sub
     '----------------------------------------------------------------------------
-    Private Sub ComboBoxInputEol_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxInputEol.TextChanged
+    Private Sub ComboBoxInputEol_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxInputEol.SelectedIndexChanged
         m_CommInputEol = ComboBoxInputEol.SelectedIndex
     End Sub
     '----------------------------------------------------------------------------
-    Private Sub ComboBoxInputFormat_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxInputFormat.TextChanged
+    Private Sub ComboBoxInputFormat_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxInputFormat.SelectedIndexChanged
         With ListBoxInput
             .Items.Clear()
             Select Case ComboBoxInputFormat.SelectedIndex
