@@ -1,6 +1,13 @@
 #!/bin/sh
-# Builds CommPort and starts it under Mono, with the stand-ins from stubs/ built beside it.
+# Builds CommPort and starts it under Mono with the stand-ins from stubs/: libkernel32.so beside the program,
+# the pty shim preloaded, and the virtual cable (stubs/cable) from /tmp/ttyCommPort to /tmp/ttyDevice.
 set -e
 cd "$(dirname "$0")"
 dotnet build src -nologo -v q
-exec mono src/bin/Debug/net48/CommPort.exe
+out=$PWD/src/bin/Debug/net48
+stubs/cable &
+cable=$!
+status=0
+LD_PRELOAD=$out/libptyshim.so mono "$out/CommPort.exe" || status=$?
+kill $cable
+exit $status
