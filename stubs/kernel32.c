@@ -16,8 +16,8 @@ static char *unix_path(const char *name) {
     return path;
 }
 
-/* Reads the file's lines without their line ends; returns 0 when the file can't be read. */
-static int ini_read(const char *file, Ini *ini) {
+/* Reads the file's lines without their line ends; a file that can't be read has none. */
+static void ini_read(const char *file, Ini *ini) {
     char *path = unix_path(file), *text = NULL;
     size_t size = 0;
     ssize_t length;
@@ -25,7 +25,7 @@ static int ini_read(const char *file, Ini *ini) {
     free(path);
     ini->line = NULL;
     ini->count = 0;
-    if (!f) return 0;
+    if (!f) return;
     while ((length = getline(&text, &size, f)) >= 0) {
         while (length > 0 && (text[length - 1] == '\n' || text[length - 1] == '\r')) text[--length] = 0;
         ini->line = realloc(ini->line, (ini->count + 1) * sizeof(char *));
@@ -33,7 +33,6 @@ static int ini_read(const char *file, Ini *ini) {
     }
     free(text);
     fclose(f);
-    return 1;
 }
 
 static void ini_free(Ini *ini) {

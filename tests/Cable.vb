@@ -13,7 +13,7 @@ Friend Class Cable
     Friend ReadOnly End1 As String = Path.Combine(Path.GetTempPath(), "ttyCommPort" & Guid.NewGuid.ToString("N"))
     Private ReadOnly End2 As String = End1 & "Device"
     Private ReadOnly Socat As Process
-    Friend ReadOnly Device As SerialPort
+    Private ReadOnly Device As SerialPort
 
     Friend Sub New()
         Dim script As String = Path.Combine(Path.GetDirectoryName(GetType(Cable).Assembly.Location), "..", "..", "..", "..", "stubs", "cable")
