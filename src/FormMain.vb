@@ -169,10 +169,11 @@ Public Class FormMain
             Case 2 'Nmea
                 If highlite Then
                     Call ListBoxInputAdd(text, highlite)
-                ElseIf text.Substring(0, 1) = "$" Then
+                ElseIf Mid(text, 1, 1) = "$" Then
                     With ListBoxInput
                         For i = 0 To .Items.Count - 1
-                            If text.Substring(0, 6) = .Items(i).ToString.Substring(0, 6) Then
+                            ' Mid takes what there is of the first six characters of a shorter line.
+                            If Mid(text, 1, 6) = Mid(.Items(i).ToString, 1, 6) Then
                                 .Items(i) = text
                                 Exit Sub
                             End If

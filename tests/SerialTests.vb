@@ -98,8 +98,11 @@ Public Class SerialTests
     Public Sub Input_Nmea_KeepsOneSortedRowPerSentence()
         Start()
         Form.ComboBoxInputFormat.SelectedIndex = 2
-        Cable.Send(Form.SerialPort, "$GPRMC,1" & vbCrLf & "$GPGGA,1" & vbCrLf & "$GPRMC,2" & vbCrLf)
-        Assert.Equal({"$GPGGA,1<13><10>", "$GPRMC,2<13><10>"}, Lines(Form.ListBoxInput))
+        Cable.Send(Form.SerialPort, vbLf & "$GPRMC,1" & vbCrLf & "$GPGGA,1" & vbCrLf & "$GPRMC,2" & vbCrLf)
+        Assert.Equal({"$GPGGA,1<13><10>", "$GPRMC,2<13><10>", "<10>"}, Lines(Form.ListBoxInput))
+        Form.ComboBoxInputEol.SelectedIndex = 0
+        Cable.Send(Form.SerialPort, "$GP")
+        Assert.Contains("$GP", Lines(Form.ListBoxInput))
     End Sub
 
     <Fact>
