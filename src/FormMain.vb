@@ -211,8 +211,12 @@ Public Class FormMain
             Call Thread.Sleep(250)
         End If
         ' Controls may only be touched on the UI thread. Invoke is synchronous, so the event
-        ' thread waits here until CommDataReceived returns.
-        Invoke(New CallCommDataReceived(AddressOf CommDataReceived), e)
+        ' thread waits here until CommDataReceived returns. An event that comes as the window closes
+        ' has no form left to show it, and is dropped.
+        Try
+            Invoke(New CallCommDataReceived(AddressOf CommDataReceived), e)
+        Catch ex As Exception When Not IsHandleCreated
+        End Try
     End Sub
     '----------------------------------------------------------------------------
     Private Sub CommDataReceived(ByVal e As System.IO.Ports.SerialDataReceivedEventArgs)
@@ -263,7 +267,10 @@ Public Class FormMain
     '----------------------------------------------------------------------------
     Public Delegate Sub CallCommErrorReceived(ByVal e As System.IO.Ports.SerialErrorReceivedEventArgs)
     Private Sub SerialPort_ErrorReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialErrorReceivedEventArgs) Handles SerialPort.ErrorReceived
-        Invoke(New CallCommErrorReceived(AddressOf CommErrorReceived), e)
+        Try
+            Invoke(New CallCommErrorReceived(AddressOf CommErrorReceived), e)
+        Catch ex As Exception When Not IsHandleCreated
+        End Try
     End Sub
     '----------------------------------------------------------------------------
     Private Sub CommErrorReceived(ByVal e As System.IO.Ports.SerialErrorReceivedEventArgs)
@@ -289,7 +296,10 @@ Public Class FormMain
     '----------------------------------------------------------------------------
     Public Delegate Sub CallCommPinChanged(ByVal e As System.IO.Ports.SerialPinChangedEventArgs)
     Private Sub SerialPort_PinChanged(ByVal sender As Object, ByVal e As System.IO.Ports.SerialPinChangedEventArgs) Handles SerialPort.PinChanged
-        Invoke(New CallCommPinChanged(AddressOf CommPinChanged), e)
+        Try
+            Invoke(New CallCommPinChanged(AddressOf CommPinChanged), e)
+        Catch ex As Exception When Not IsHandleCreated
+        End Try
     End Sub
     '----------------------------------------------------------------------------
     Private Sub CommPinChanged(ByVal e As System.IO.Ports.SerialPinChangedEventArgs)

@@ -106,6 +106,14 @@ Public Class SerialTests
     End Sub
 
     <Fact>
+    Public Sub Input_ArrivingAsTheWindowCloses_IsDropped()
+        Start()
+        Form.Close()
+        Cable.Raise(Form.SerialPort, SerialData.Chars)
+        Assert.True(Form.IsDisposed)
+    End Sub
+
+    <Fact>
     Public Sub Input_PauseDropsUntilContinue_AndClearEmpties()
         Start()
         Form.ButtonInputPause.PerformClick()
