@@ -459,9 +459,9 @@ Public Class FormMain
         Call ProfileRecallData("CommPort", "Rate", ComboBoxCommRate.Text, FileName)
         Call ProfileRecallData("CommPort", "Rts", ComboBoxCommRts.Text, FileName)
         Call ProfileRecallData("CommPort", "StopBits", ComboBoxCommStopBits.Text, FileName)
-        Call ProfileRecallData("Input", "Eol Index", ComboBoxInputEol.SelectedIndex, FileName)
-        ' Format is recalled after Eol, and its change handler sets Eol to that format's default.
+        ' Format is recalled before Eol, since its change handler sets Eol to that format's default.
         Call ProfileRecallData("Input", "Format Index", ComboBoxInputFormat.SelectedIndex, FileName)
+        Call ProfileRecallData("Input", "Eol Index", ComboBoxInputEol.SelectedIndex, FileName)
         Call ProfileRecallData("Output", "Enter Index", ComboBoxOutputEnter.SelectedIndex, FileName)
     End Sub
     '----------------------------------------------------------------------------
