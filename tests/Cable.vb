@@ -64,6 +64,9 @@ Friend Class Cable
         Device.Close()
         Socat.Kill()
         Socat.WaitForExit()
+        ' A killed socat leaves its links behind.
+        File.Delete(End1)
+        File.Delete(End2)
     End Sub
 
 End Class
