@@ -355,17 +355,17 @@ Public Class FormMain
         End If
     End Sub
     '----------------------------------------------------------------------------
-    Private Sub ComboBoxInputEol_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxInputEol.SelectedIndexChanged
+    Private Sub ComboBoxInputEol_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxInputEol.SelectedIndexChanged
         m_CommInputEol = ComboBoxInputEol.SelectedIndex
     End Sub
     '----------------------------------------------------------------------------
-    Private Sub ComboBoxInputFormat_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxInputFormat.SelectedIndexChanged
+    Private Sub ComboBoxInputFormat_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxInputFormat.SelectedIndexChanged
         With ListBoxInput
             .Items.Clear()
             Select Case ComboBoxInputFormat.SelectedIndex
                 Case 0 'Hex
                     .Sorted = False
-                    ' Setting SelectedIndex fires ComboBoxInputEol_TextChanged, which updates
+                    ' Setting SelectedIndex fires ComboBoxInputEol_SelectedIndexChanged, which updates
                     ' m_CommInputEol.
                     ComboBoxInputEol.SelectedIndex = 1
                 Case 1 'Ascii
