@@ -69,7 +69,7 @@ Partial Class FormMain
         Me.Label13 = New System.Windows.Forms.Label()
         Me.ListBoxOutput = New System.Windows.Forms.ListBox()
         Me.TabPage3 = New System.Windows.Forms.TabPage()
-        Me.ButtonModemIrdium = New System.Windows.Forms.Button()
+        Me.ButtonModemIridium = New System.Windows.Forms.Button()
         Me.Label12 = New System.Windows.Forms.Label()
         Me.ButtonModemPactor = New System.Windows.Forms.Button()
         Me.Label8 = New System.Windows.Forms.Label()
@@ -549,7 +549,7 @@ Partial Class FormMain
         '
         'TabPage3
         '
-        Me.TabPage3.Controls.Add(Me.ButtonModemIrdium)
+        Me.TabPage3.Controls.Add(Me.ButtonModemIridium)
         Me.TabPage3.Controls.Add(Me.Label12)
         Me.TabPage3.Controls.Add(Me.ButtonModemPactor)
         Me.TabPage3.Controls.Add(Me.Label8)
@@ -561,16 +561,16 @@ Partial Class FormMain
         Me.TabPage3.Text = "Modem"
         Me.TabPage3.UseVisualStyleBackColor = True
         '
-        'ButtonModemIrdium
+        'ButtonModemIridium
         '
-        Me.ButtonModemIrdium.AutoSize = True
-        Me.ButtonModemIrdium.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
-        Me.ButtonModemIrdium.Location = New System.Drawing.Point(199, 37)
-        Me.ButtonModemIrdium.Name = "ButtonModemIrdium"
-        Me.ButtonModemIrdium.Size = New System.Drawing.Size(47, 23)
-        Me.ButtonModemIrdium.TabIndex = 3
-        Me.ButtonModemIrdium.Text = "Iridium"
-        Me.ButtonModemIrdium.UseVisualStyleBackColor = True
+        Me.ButtonModemIridium.AutoSize = True
+        Me.ButtonModemIridium.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
+        Me.ButtonModemIridium.Location = New System.Drawing.Point(199, 37)
+        Me.ButtonModemIridium.Name = "ButtonModemIridium"
+        Me.ButtonModemIridium.Size = New System.Drawing.Size(47, 23)
+        Me.ButtonModemIridium.TabIndex = 3
+        Me.ButtonModemIridium.Text = "Iridium"
+        Me.ButtonModemIridium.UseVisualStyleBackColor = True
         '
         'Label12
         '
@@ -713,7 +713,7 @@ Partial Class FormMain
     Friend WithEvents Label12 As System.Windows.Forms.Label
     Friend WithEvents ButtonModemPactor As System.Windows.Forms.Button
     Friend WithEvents Label8 As System.Windows.Forms.Label
-    Friend WithEvents ButtonModemIrdium As System.Windows.Forms.Button
+    Friend WithEvents ButtonModemIridium As System.Windows.Forms.Button
     Friend WithEvents ButtonInputClear As System.Windows.Forms.Button
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripButtonAbout As System.Windows.Forms.ToolStripButton

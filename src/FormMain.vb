@@ -68,7 +68,7 @@ Public Class FormMain
         ComboBoxCommRts.Enabled = Not running
         ComboBoxCommStopBits.Enabled = Not running
         ListBoxOutput.Enabled = running
-        ButtonModemIrdium.Enabled = running
+        ButtonModemIridium.Enabled = running
         ButtonModemPactor.Enabled = running
     End Sub
     '----------------------------------------------------------------------------
@@ -432,7 +432,7 @@ Public Class FormMain
         End Try
     End Sub
     '----------------------------------------------------------------------------
-    Private Sub ButtonModemIrdium_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonModemIrdium.Click
+    Private Sub ButtonModemIridium_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonModemIridium.Click
         Try
             ComboBoxInputFormat.SelectedIndex = 1
             ' Same order as for Pactor. The reply is split on CR.

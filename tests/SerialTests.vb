@@ -162,7 +162,7 @@ Public Class SerialTests
     Public Sub Modem_Iridium_SendsCregInAsciiWithCr()
         Start()
         Form.TabControl.SelectedIndex = 2
-        Form.ButtonModemIrdium.PerformClick()
+        Form.ButtonModemIridium.PerformClick()
         Assert.Equal("AT+CREG?" & vbCrLf, Cable.Received(10))
         Assert.Equal({"Ascii", "<CR>"}, {Form.ComboBoxInputFormat.Text, Form.ComboBoxInputEol.Text})
         Assert.Equal({"AT+CREG?<13><10>", ""}, Lines(Form.ListBoxOutput))
