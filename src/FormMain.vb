@@ -90,7 +90,6 @@ Public Class FormMain
         ListBoxOutput.Items.Add("")
 
         Dim Text As String
-        Dim ex As Exception
         With SerialPort
             Try
                 ' Text is converted implicitly. Non-numeric text or a bad port name throws, and
@@ -114,7 +113,7 @@ Public Class FormMain
                     ", Cts=" & .CtsHolding & _
                     ", Dsr=" & .DsrHolding & ">>"
                 Call CommInput(Text, True)
-            Catch ex
+            Catch ex As Exception
                 ' Any failure restores the stopped state and shows the message. The switch to the
                 ' I/O tab is skipped.
                 Call CommStop(ex.Message)
@@ -220,8 +219,7 @@ Public Class FormMain
     End Sub
     '----------------------------------------------------------------------------
     Private Sub CommDataReceived(ByVal e As System.IO.Ports.SerialDataReceivedEventArgs)
-        If Not m_CommEnabled Then : Exit Sub
-        End If
+        If Not m_CommEnabled Then Exit Sub
         Dim Text As String
         Dim [Char] As Integer
         Select Case e.EventType
@@ -274,8 +272,7 @@ Public Class FormMain
     End Sub
     '----------------------------------------------------------------------------
     Private Sub CommErrorReceived(ByVal e As System.IO.Ports.SerialErrorReceivedEventArgs)
-        If Not m_CommEnabled Then : Exit Sub
-        End If
+        If Not m_CommEnabled Then Exit Sub
         Dim Text As String
         Select Case e.EventType
             Case SerialError.Frame
@@ -303,8 +300,7 @@ Public Class FormMain
     End Sub
     '----------------------------------------------------------------------------
     Private Sub CommPinChanged(ByVal e As System.IO.Ports.SerialPinChangedEventArgs)
-        If Not m_CommEnabled Then : Exit Sub
-        End If
+        If Not m_CommEnabled Then Exit Sub
         Dim Text As String
         Select Case e.EventType
             Case SerialPinChange.Break
