@@ -142,7 +142,7 @@ Public Class FormMain
     End Sub
     '----------------------------------------------------------------------------
     Private Sub CommInput(ByVal text As String, ByVal highlite As Boolean)
-        Static StaticAll As New System.Text.StringBuilder
+        Static HexLine As New System.Text.StringBuilder
         Dim i As Integer
 
         ' Input that arrives while paused is dropped, not buffered.
@@ -153,15 +153,15 @@ Public Class FormMain
                 If highlite Then
                     Call ListBoxInputAdd(text, highlite)
                 Else
-                    ' StaticAll keeps its value between calls, so it is reset for each chunk.
-                    StaticAll.Length = 0
+                    ' HexLine keeps its value between calls, so it is reset for each chunk.
+                    HexLine.Length = 0
                     Call ListBoxInputAdd("Data Size=" & text.Length, False)
-                    StaticAll.Append("Data")
+                    HexLine.Append("Data")
                     For i = 0 To text.Length - 1
                         ' Hex digits are not padded, e.g. "A" followed by CR gives "Data 41 D".
-                        StaticAll.Append(" " & Hex(Asc(text.Chars(i))))
+                        HexLine.Append(" " & Hex(Asc(text.Chars(i))))
                     Next i
-                    Call ListBoxInputAdd(StaticAll.ToString, False)
+                    Call ListBoxInputAdd(HexLine.ToString, False)
                 End If
             Case 1 'Ascii
                 Call ListBoxInputAdd(text, highlite)
